@@ -1,5 +1,3 @@
-Imports Man3000FileProcess.My
-
 ' Drives the real forms through their default instances, as the program does, in a
 ' working directory of its own. Tests of one class run one at a time.
 Public Class FormsTests
