@@ -78,18 +78,18 @@ Public Class frmSettings
             OpenFileDialog1.InitialDirectory = txtFilePath.Text
         End If
 
-        OpenFileDialog1.ShowDialog()
-
-        ' Text after the last backslash: for "C:\cdr\calls.txt" LastIndexOf gives 6, so Mid starts
-        ' at 8 and returns "calls.txt".
-        txtFileName.Text = Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.LastIndexOf("\") + 2)
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            ' Text after the last backslash: for "C:\cdr\calls.txt" LastIndexOf gives 6, so Mid starts
+            ' at 8 and returns "calls.txt".
+            txtFileName.Text = Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.LastIndexOf("\") + 2)
+        End If
 
     End Sub
 
     Private Sub btnFindFolder_Click(sender As Object, e As EventArgs) Handles btnFindFolder.Click
-        FolderBrowserDialog1.ShowDialog()
-
-        txtFilePath.Text = FolderBrowserDialog1.SelectedPath
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
+            txtFilePath.Text = FolderBrowserDialog1.SelectedPath
+        End If
 
     End Sub
 

@@ -156,24 +156,31 @@ Public Class FormsTests
     End Sub
 
     <Fact>
-    Public Sub FolderButtonPutsChosenFolderInFilePath()
-        Dim settings = OpenSettings(0, "", "")
+    Public Sub FolderButtonPutsChosenFolderInFilePathOnlyOnOk()
+        Dim settings = OpenSettings(0, "C:\cdr\", "")
         settings.FolderBrowserDialog1.SelectedPath = Folder
 
         Answering(Sub(shown) shown.Close(), Sub() settings.btnFindFolder.PerformClick())
+        Assert.Equal("C:\cdr\", settings.txtFilePath.Text)
 
+        Answering(Sub(shown) shown.DialogResult = DialogResult.OK, Sub() settings.btnFindFolder.PerformClick())
         Assert.Equal(Folder, settings.txtFilePath.Text)
     End Sub
 
     <Fact>
-    Public Sub FileButtonStartsInFilePathAndTakesTextAfterLastBackslash()
-        Dim settings = OpenSettings(0, Folder, "")
-        settings.OpenFileDialog1.FileName = "C:\cdr\calls.txt"
+    Public Sub FileButtonStartsInFilePathAndTakesTextAfterLastBackslashOnlyOnOk()
+        Dim settings = OpenSettings(0, Folder, "calls.txt")
+        Directory.CreateDirectory("cdr")
+        File.WriteAllText("cdr\report.txt", "")
+        settings.OpenFileDialog1.FileName = "cdr\report.txt"
 
         Answering(Sub(shown) shown.Close(), Sub() settings.btnFindFile.PerformClick())
-
         Assert.Equal(Folder, settings.OpenFileDialog1.InitialDirectory)
         Assert.Equal("calls.txt", settings.txtFileName.Text)
+
+        Answering(Sub(shown) shown.Controls.OfType(Of Button)().First(Function(b) b.Text.Contains("Open")).PerformClick(),
+                  Sub() settings.btnFindFile.PerformClick())
+        Assert.Equal("report.txt", settings.txtFileName.Text)
     End Sub
 
 End Class
